@@ -113,6 +113,8 @@ Public Class frmPDSToyakHistory
 
             End With
 
+            SameWeekSeek(DList)
+
             ' The start label takes the last row's date and the end label takes the first row's
             ' date. The range therefore reads earliest to latest only when the service lists rows
             ' newest first.
@@ -192,8 +194,8 @@ Public Class frmPDSToyakHistory
                                 ' ingredient.
                                 If InG = False Then
 
-                                    If y = .RowCount - 1 Then
-                                        INs = y - 1
+                                    If y >= lS.Count Then
+                                        INs = lS.Count - 1
                                     Else
                                         INs = y
                                     End If
@@ -217,8 +219,8 @@ Public Class frmPDSToyakHistory
                                 End If
 
                                 ' This keeps INs on the last index so that lS(INs) stays in range.
-                                If INs = lS.Count Then
-                                    INs = INs - 1
+                                If INs >= lS.Count Then
+                                    INs = lS.Count - 1
                                 End If
 
                                 '★★★★★

@@ -1,4 +1,4 @@
-Imports cspModCommon.DbCommon
+Imports pelnodexModCommon.modCommon
 
 
 Public Class frmPDSmsg
@@ -13,7 +13,7 @@ Public Class frmPDSmsg
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
 
         If chkAlim.Checked = False Then
-            Call cspModCommon.modCommon.Msg("환자에게 마약류 첩약(투약)정보 열람요청 사실을 사전에 알려야만 조회 및 처방을 할 수 있습니다.!!", MessageBoxButtons.OK, 1, "")
+            Call pelnodexModCommon.modCommon.Msg("환자에게 마약류 첩약(투약)정보 열람요청 사실을 사전에 알려야만 조회 및 처방을 할 수 있습니다.!!", MessageBoxButtons.OK, 1, "")
             Exit Sub
 
         End If

@@ -1,0 +1,22 @@
+Imports sydeZo
+
+''' <summary>Job 4: the Nims site browser.</summary>
+Public Class BrowserTests
+
+    <Fact>
+    Public Sub PDSBrowserCall_logs_in_and_shows_the_login_address()
+        Dim agent = UseAgent()
+        Using form As New frmPDSBrowser
+            form.PDSBrowserCall("WEEK", "D1", "1")
+
+            Dim query = "k=KEY1&lcn=L1&fg=01&s=WEEK&swid=YOUR_SOFTWARE_ID"
+            Assert.Contains("/api/apiChkLogin.do?" & query, agent.Requests)
+            Dim browser = CType(form.pnlBrowser.Controls(0), CefSharp.WinForms.ChromiumWebBrowser)
+            Assert.Equal("http://127.0.0.1:26104/api/apiChkLogin.do?" & query, browser.Address)
+            Assert.Equal("ko-KR", browser.BrowserSettings.AcceptLanguageList)
+            Assert.Equal(DockStyle.Fill, browser.Dock)
+            Assert.True(CefSharp.Cef.IsInitialized)
+        End Using
+    End Sub
+
+End Class
