@@ -43,13 +43,16 @@ Public Class ToyakHistoryTests
     End Sub
 
     <Fact>
-    Public Sub A_history_of_one_drug_with_a_same_week_pair_loads()
+    Public Sub Histories_with_fewer_dates_in_a_week_than_the_search_steps_load()
         UseAgent()
         Using form As New frmPDSToyakHistory
             Assert.True(Result(form.PDSCall("FOUR", "01", "D1", "", "800101", "1")))
-
             Dim colours = Enumerable.Range(0, 4).Select(Function(row) Cell(form, row, 0).BackColor.ToArgb())
             Assert.Equal({Color.White.ToArgb(), Orange.ToArgb(), Orange.ToArgb(), Color.White.ToArgb()}, colours)
+
+            ' A week of four dates, then a month whose week holds two.
+            Assert.True(Result(form.PDSCall("MONTHS", "01", "D1", "", "800101", "1")))
+            Assert.Equal(6, form.sprList.ActiveSheet.RowCount)
         End Using
     End Sub
 
