@@ -37,8 +37,9 @@ Module Program
         Dim context As New PendingContext
         SynchronizationContext.SetSynchronizationContext(context)
         Dim screen = Open(args)
-        ' Runs while a window is open (a Nims browser opened from a dialog stays) or a handler runs.
-        Do Until screen.IsCompleted AndAlso Application.OpenForms.Count = 0 AndAlso context.Pending = 0
+        ' Runs while a window is shown (a Nims browser opened from a dialog stays) or a handler runs;
+        ' Mono keeps its hidden printing-status window among the open forms after a print preview.
+        Do Until screen.IsCompleted AndAlso Not Application.OpenForms.Cast(Of Form).Any(Function(f) f.Visible) AndAlso context.Pending = 0
             Application.DoEvents()
             Thread.Sleep(20)
         Loop
