@@ -34,6 +34,7 @@ Module ModPDS
         If registryKey IsNot Nothing Then
             ' An empty name reads the key's default value, which holds the full path.
             Dim executablePath As Object = registryKey.GetValue("")
+            registryKey.Close()
             If executablePath IsNot Nothing Then
                 Return executablePath.ToString()
             End If

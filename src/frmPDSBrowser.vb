@@ -40,10 +40,10 @@ Public Class frmPDSBrowser
         Dim APIurl = ""
         Dim request As Object
 
-        dataform = $"k={k}"
-        dataform += $"&lcn={lcn}"
+        dataform = $"k={Net.WebUtility.UrlEncode(k)}"
+        dataform += $"&lcn={Net.WebUtility.UrlEncode(lcn)}"
         dataform += $"&fg={efg}"
-        dataform += $"&s={s}"
+        dataform += $"&s={Net.WebUtility.UrlEncode(s)}"
         dataform += $"&swid={swid}"
 
         APIurl = $"http://{BaseListR.마약류투약내역조회(Val(Saup) - 1).IP주소}:26104/api" & "/apiChkLogin.do"

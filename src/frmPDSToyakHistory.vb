@@ -182,8 +182,8 @@ Public Class frmPDSToyakHistory
 
                         Dim HyoneungS As String = ""
                         Dim SeoungbunS As String = ""
-                        Dim INs As Integer
-                        Dim InG As Boolean
+                        Dim INs As Integer = 0
+                        Dim InG As Boolean = False
 
                         For y As Integer = 0 To 6
 
@@ -414,6 +414,8 @@ Public Class frmPDSToyakHistory
         '03:초기조회
 
         Dim RtnText As String = Await clsPDS.APICall(SerViceKey, DrNo, Hosts, eJumin, "03", "", "", "", PDSSaup)
+        ' An empty reply (the service unreachable) has nothing to parse.
+        If RtnText = "" Then Return False
         Dim resultObject = JObject.Parse(RtnText)
 
         Dim responseCode = CType(resultObject.SelectToken("response.code"), String)

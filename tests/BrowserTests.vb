@@ -17,6 +17,14 @@ Public Class BrowserTests
             Assert.Equal(DockStyle.Fill, browser.Dock)
             Assert.True(CefSharp.Cef.IsInitialized)
         End Using
+
+        ' An encoded key and 주민번호 keep their +, /, & and = characters.
+        Sql("UPDATE pdsservice SET ps_key = @p0", "K+1/=")
+        agent.Requests.Clear()
+        Using form As New frmPDSBrowser
+            form.PDSBrowserCall("A&B=", "D1", "1")
+            Assert.Equal({"/api/apiChkLogin.do?k=K%2B1%2F%3D&lcn=L1&fg=01&s=A%26B%3D&swid=YOUR_SOFTWARE_ID"}, agent.Requests)
+        End Using
     End Sub
 
 End Class

@@ -39,6 +39,11 @@ Public Class ToyakHistoryTests
             Assert.Equal({Orange.ToArgb(), Orange.ToArgb(), Blue.ToArgb(), Color.White.ToArgb()}, colours)
             Assert.Equal(Color.Yellow, Cell(form, 2, 6).ForeColor)
             Assert.Equal(Color.White, Cell(form, 0, 1).BackColor)
+
+            ' A second same-week group is compared with its own first row only.
+            Result(form.PDSCall("TWOWEEKS", "01", "D1", "", "800101", "1"))
+            colours = Enumerable.Range(0, 4).Select(Function(row) Cell(form, row, 0).BackColor.ToArgb())
+            Assert.Equal({Orange.ToArgb(), Orange.ToArgb(), Blue.ToArgb(), Blue.ToArgb()}, colours)
         End Using
     End Sub
 
@@ -77,6 +82,8 @@ Public Class ToyakHistoryTests
 
             Assert.Equal(1, form.sprList.ActiveSheet.RowCount)
             Assert.Equal("000000", form.lblBirth.Text)
+            ' Nor does the confirming call on closing fail on the empty reply.
+            Assert.False(Result(form.PDSConfCall()))
         End Using
     End Sub
 
