@@ -1,6 +1,6 @@
 Imports sydeZo
 
-''' <summary>Job 4: the Nims site browser.</summary>
+''' <summary>The Nims site browser.</summary>
 Public Class BrowserTests
 
     <Fact>

@@ -1,7 +1,7 @@
 Imports ClosedXML.Excel
 Imports sydeZo
 
-''' <summary>Job 5: the required-check drug list, its print and its Excel file.</summary>
+''' <summary>The required-check drug list, its print and its Excel file.</summary>
 Public Class DrugListTests
 
     ''' <summary>Three required drugs; two of them in-house, one with an older price row.</summary>

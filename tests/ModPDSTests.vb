@@ -1,7 +1,7 @@
 Imports Microsoft.Win32
 Imports sydeZo
 
-''' <summary>Job 8: the browser helpers read the registry's App Paths key.</summary>
+''' <summary>The browser helpers read the registry's App Paths key.</summary>
 Public Class ModPDSTests
 
     <Fact>

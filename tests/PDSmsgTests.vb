@@ -1,6 +1,6 @@
 Imports sydeZo
 
-''' <summary>Job 2: the consent dialog.</summary>
+''' <summary>The consent dialog.</summary>
 Public Class PDSmsgTests
 
     <Fact>

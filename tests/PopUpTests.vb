@@ -1,6 +1,6 @@
 Imports sydeZo
 
-''' <summary>Job 1: the notice popup and its opt-out.</summary>
+''' <summary>The notice popup and its opt-out.</summary>
 Public Class PopUpTests
 
     <Fact>

@@ -1,7 +1,7 @@
 Imports pelnodexModCommon
 Imports sydeZo
 
-''' <summary>Job 6, the failure log, and the doctor's licence that the PDS calls send.</summary>
+''' <summary>The failure log and the doctor's licence that the PDS calls send.</summary>
 Public Class RepositoryTests
 
     <Fact>

@@ -1,7 +1,7 @@
 Imports Newtonsoft.Json
 Imports sydeZo
 
-''' <summary>Job 7: the service's drug-list reply mapped onto Response.</summary>
+''' <summary>The service's drug-list reply mapped onto Response.</summary>
 Public Class ResponseTests
 
     <Fact>

@@ -1,6 +1,6 @@
 Imports sydeZo
 
-''' <summary>Job 3: the medication history, its same-week highlighting and its confirming call.</summary>
+''' <summary>The medication history, its same-week highlighting and its confirming call.</summary>
 Public Class ToyakHistoryTests
 
     Private Shared ReadOnly Orange As Color = Color.FromArgb(255, 106, 0)
