@@ -146,7 +146,7 @@ Public Class frmPDSToyakHistory
         Dim seekDay As String
         Dim seekDays As New List(Of Date)
 
-        Dim selectList As Dictionary(Of String, List(Of Date))
+        Dim monthGroups As Dictionary(Of String, List(Of Date))
 
         For i As Integer = 0 To PDataList.Count - 1
 
@@ -159,31 +159,31 @@ Public Class frmPDSToyakHistory
 
         Next
 
-        selectList = GroupDatesByYearMonth(seekDays)
+        monthGroups = GroupDatesByYearMonth(seekDays)
 
-        For Each yearMonth In selectList.Keys
+        For Each yearMonth In monthGroups.Keys
 
-            Dim pDays As List(Of Date) = selectList(yearMonth)
-            Dim groups As Dictionary(Of Integer, List(Of Date)) = GroupDatesByWeek(pDays)
+            Dim monthDays As List(Of Date) = monthGroups(yearMonth)
+            Dim weekGroups As Dictionary(Of Integer, List(Of Date)) = GroupDatesByWeek(monthDays)
 
-            For Each group In groups.Keys
+            For Each week In weekGroups.Keys
 
-                Dim l1 As List(Of Date) = groups(group)
+                Dim weekDays As List(Of Date) = weekGroups(week)
 
-                If l1.Count > 1 Then
+                If weekDays.Count > 1 Then
 
-                    Dim lS As New List(Of String)
+                    Dim weekDates As New List(Of String)
 
-                    For SD As Integer = 0 To l1.Count - 1
-                        lS.Add(l1(SD).ToString("yyyy-MM-dd"))
+                    For SD As Integer = 0 To weekDays.Count - 1
+                        weekDates.Add(weekDays(SD).ToString("yyyy-MM-dd"))
                     Next
 
                     With sv
 
                         Dim HyoneungS As String = ""
                         Dim SeoungbunS As String = ""
-                        Dim INs As Integer = 0
-                        Dim InG As Boolean = False
+                        Dim dateIndex As Integer = 0
+                        Dim inGroup As Boolean = False
 
                         For y As Integer = 0 To 6
 
@@ -192,12 +192,12 @@ Public Class frmPDSToyakHistory
                                 ' The first row whose date equals the current bucket date becomes
                                 ' the anchor. Later rows are compared against its efficacy and
                                 ' ingredient.
-                                If InG = False Then
+                                If inGroup = False Then
 
-                                    If y >= lS.Count Then
-                                        INs = lS.Count - 1
+                                    If y >= weekDates.Count Then
+                                        dateIndex = weekDates.Count - 1
                                     Else
-                                        INs = y
+                                        dateIndex = y
                                     End If
 
                                     HyoneungS = ""
@@ -206,27 +206,27 @@ Public Class frmPDSToyakHistory
                                     ' Cells hold dates as "yyyy-MM-dd", written by ListLoad, so
                                     ' this string compare matches only while both sides keep that
                                     ' format.
-                                    If modComSpread.CellX(sv, i, "처방일자").Value = lS(INs) Then
+                                    If modComSpread.CellX(sv, i, "처방일자").Value = weekDates(dateIndex) Then
 
                                         HyoneungS = modComSpread.CellX(sv, i, "효능").Value
                                         SeoungbunS = modComSpread.CellX(sv, i, "성분").Value
-                                        INs = INs + 1
-                                        InG = True
+                                        dateIndex = dateIndex + 1
+                                        inGroup = True
                                         Continue For
 
                                     End If
 
                                 End If
 
-                                ' This keeps INs on the last index so that lS(INs) stays in range.
-                                If INs >= lS.Count Then
-                                    INs = lS.Count - 1
+                                ' This keeps weekDates(dateIndex) in range.
+                                If dateIndex >= weekDates.Count Then
+                                    dateIndex = weekDates.Count - 1
                                 End If
 
                                 '★★★★★
                                 '마약 & 향정 대장 동일주차조회 루프
 
-                                If modComSpread.CellX(sv, i, "처방일자").Value = lS(INs) Then
+                                If modComSpread.CellX(sv, i, "처방일자").Value = weekDates(dateIndex) Then
 
                                     If modComSpread.CellX(sv, i, "성분").Value = SeoungbunS AndAlso
                                         modComSpread.CellX(sv, i, "효능").Value = HyoneungS Then
@@ -309,14 +309,14 @@ Public Class frmPDSToyakHistory
 
                                     End If
 
-                                    If INs <= lS.Count Then
-                                        INs = INs + 1
+                                    If dateIndex <= weekDates.Count Then
+                                        dateIndex = dateIndex + 1
                                     End If
 
                                     ' Once every date of the bucket has been consumed, the next
                                     ' matching row becomes a fresh anchor.
-                                    If l1.Count = INs Then
-                                        InG = False
+                                    If weekDays.Count = dateIndex Then
+                                        inGroup = False
                                     End If
 
                                 End If
@@ -336,19 +336,19 @@ Public Class frmPDSToyakHistory
     End Sub
 
     Private Function GroupDatesByYearMonth(dates As List(Of Date)) As Dictionary(Of String, List(Of Date))
-        Dim selectList As New Dictionary(Of String, List(Of Date))
+        Dim monthGroups As New Dictionary(Of String, List(Of Date))
 
         For Each d As Date In dates
             ' Dates are keyed by year and month, so a week that crosses a month boundary is split
             ' into two groups. A week key from GroupDatesByWeek is compared only within one month.
             Dim yearMonth As String = d.ToString("yyyy-MM")
-            If Not selectList.ContainsKey(yearMonth) Then
-                selectList(yearMonth) = New List(Of Date)
+            If Not monthGroups.ContainsKey(yearMonth) Then
+                monthGroups(yearMonth) = New List(Of Date)
             End If
-            selectList(yearMonth).Add(d)
+            monthGroups(yearMonth).Add(d)
         Next
 
-        Return selectList
+        Return monthGroups
     End Function
 
     Private Function GroupDatesByWeek(dates As List(Of Date)) As Dictionary(Of Integer, List(Of Date))
