@@ -397,14 +397,14 @@ Public Class frmPDSToyakHistory
 
     Public Async Function PDSConfCall() As Task(Of Boolean)
 
-        Dim SerViceKey As String
+        Dim ServiceKey As String
         Dim Hosts As String = "01"
         Dim DrNo As String
 
         ' Saup is one-based, so "1" selects the first 인증키 entry. PDSSaup is set only after
         ' PDSCall's request returns, so this method and the browser button rely on PDSCall having
         ' finished.
-        SerViceKey = BaseListR.마약류투약내역조회((Val(PDSSaup)) - 1).인증키
+        ServiceKey = BaseListR.마약류투약내역조회(Val(PDSSaup) - 1).인증키
         ' Only the part before the first "/" of the license lookup is sent.
         DrNo = Split(ModPDS.DocLicenceSeek(DocJin), "/")(0)
 
@@ -413,7 +413,7 @@ Public Class frmPDSToyakHistory
         '02:약물 전체 재조회
         '03:초기조회
 
-        Dim RtnText As String = Await clsPDS.APICall(SerViceKey, DrNo, Hosts, eJumin, "03", "", "", "", PDSSaup)
+        Dim RtnText As String = Await clsPDS.APICall(ServiceKey, DrNo, Hosts, eJumin, "03", "", "", "", PDSSaup)
         ' An empty reply (the service unreachable) has nothing to parse.
         If RtnText = "" Then Return False
         Dim resultObject = JObject.Parse(RtnText)
@@ -442,13 +442,13 @@ Public Class frmPDSToyakHistory
 
     Public Async Function PDSCall(encJumin As String, Gubun As String, Jinchal As String, nt As String, Birth As String, Saup As String) As Task(Of Boolean)
 
-        Dim SerViceKey As String
+        Dim ServiceKey As String
         Dim Gubuns As String
         Dim DrNo As String
 
-        Dim Retuntext As String
+        Dim RtnText As String
 
-        SerViceKey = BaseListR.마약류투약내역조회((Val(Saup)) - 1).인증키
+        ServiceKey = BaseListR.마약류투약내역조회(Val(Saup) - 1).인증키
         Gubuns = "01"
         ' The nt argument is replaced here, so "Y" is always sent whatever the caller passed.
         nt = "Y"
@@ -460,14 +460,14 @@ Public Class frmPDSToyakHistory
         eJumin = encJumin
         Me.DocJin = Jinchal
 
-        Retuntext = Await clsPDS.APICall(SerViceKey, DrNo, Gubuns, encJumin, Gubun, "", "", nt, Saup)
+        RtnText = Await clsPDS.APICall(ServiceKey, DrNo, Gubuns, encJumin, Gubun, "", "", nt, Saup)
 
         PDSSaup = Saup
 
         ' An empty reply returns False without touching the grid or the labels.
-        If Retuntext <> "" Then
+        If RtnText <> "" Then
 
-            ListLoad(Retuntext, Birth)
+            ListLoad(RtnText, Birth)
             Return True
 
         Else
