@@ -31,9 +31,9 @@ Public Class frmPDSDrugList
         Dim SQL As String
         ' These three lists are parallel. Index ii holds the EDI code, in-house code and in-house
         ' name of the same joined row.
-        Dim strMedi As New List(Of String)
-        Dim strMediOld As New List(Of String)
-        Dim strMediOld2 As New List(Of String)
+        Dim strMediName As New List(Of String)
+        Dim strEdiCode As New List(Of String)
+        Dim strMediCode As New List(Of String)
         sv.RowCount = 0
 
         'All 에 체크되어있으면 무조건 다나옴. 저장되있는대로.
@@ -55,9 +55,9 @@ Public Class frmPDSDrugList
             Dim dt As DataTable = My_SELECT(myCon, SQL, WSREC.DBDir)
             If dt.Rows.Count <> 0 Then
                 For Each dr As DataRow In dt.Rows
-                    strMediOld.Add(dr("drc_edicd"))
-                    strMediOld2.Add(dr("jk_code"))
-                    strMedi.Add(dr("jk_kormyung"))
+                    strEdiCode.Add(dr("drc_edicd"))
+                    strMediCode.Add(dr("jk_code"))
+                    strMediName.Add(dr("jk_kormyung"))
                 Next
             End If
             SQL = Nothing
@@ -84,10 +84,10 @@ Public Class frmPDSDrugList
                     ' The search is linear per sheet row, and the first matching code wins. Rows
                     ' with no match leave the two in-house columns empty and keep the default
                     ' colour.
-                    For ii As Integer = 0 To strMediOld.Count - 1
-                        If dr("drc_edicd") = strMediOld(ii) Then
-                            CellX(sv, R, "약수가코드").Value = strMediOld2(ii)
-                            CellX(sv, R, "제품명2").Value = strMedi(ii)
+                    For ii As Integer = 0 To strEdiCode.Count - 1
+                        If dr("drc_edicd") = strEdiCode(ii) Then
+                            CellX(sv, R, "약수가코드").Value = strMediCode(ii)
+                            CellX(sv, R, "제품명2").Value = strMediName(ii)
                             .Rows(R).ForeColor = Color.Blue
                             Exit For
                         End If
