@@ -153,7 +153,7 @@ Public Class frmPDSDrugList
         Dim pi As PrintInfo = spread.Sheets(0).PrintInfo
         pi.Header = "/c/fn""돋움""/fz""18""/fb1/fu0/fs1/f1" & PrintTitle & "/l/fz""10"" /n" &
                     "/l/fz""10"" /n" &
-                    "/l/fn""돋움""/fz""10""/fb0/fu0/fs1/f1" & "출력일자: " & Format(DateTime.Now.ToString("yyyy-MM-dd"), "") & "/fn
+                    "/l/fn""돋움""/fz""10""/fb0/fu0/fs1/f1" & "출력일자: " & DateTime.Now.ToString("yyyy-MM-dd") & "/fn
                        /r/fn""돋움""/fz""10""/fb0/fu0/fs1/f1" & "#Page :" & "/p" & "/n/l/fz""10"" /n"
 
 
