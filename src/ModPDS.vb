@@ -44,22 +44,22 @@ Module ModPDS
     End Function
 
     Function DocLicenceSeek(jinryo As String) As String
-        Dim strSql As String, careseek As String, carejong As String
+        Dim strSql As String, licence As String, licenceKind As String
         Dim rs As DataTable
 
-        careseek = ""
-        carejong = ""
+        licence = ""
+        licenceKind = ""
         ' An empty doctor_jungji, or one after today, counts as active. Fixed-width yyyyMMdd
         ' strings compare correctly as text.
         strSql = " SELECT doctor_meonheo, doctor_jong, doctor_code FROM doctor WHERE (doctor_jungji = '' or doctor_jungji > '" +
             System.DateTime.Now.ToString("yyyyMMdd") + "')" + vbCrLf + "             AND doctor_code = '" + MySqlHelper.EscapeString(If(jinryo, "")) + "' "
         rs = pelnodexModCommon.modCommon.My_SELECT(pelnodexModCommon.modCommon.myCon, strSql, pelnodexModCommon.modCommon.WSREC.DBDir)
         If rs.Rows.Count <> 0 Then
-            careseek = rs.Rows(0).Item("doctor_meonheo")
-            carejong = rs.Rows(0).Item("doctor_jong")
+            licence = rs.Rows(0).Item("doctor_meonheo")
+            licenceKind = rs.Rows(0).Item("doctor_jong")
         End If
 
         ' Gives "licence/type" from the first matching row, or just "/" when none match.
-        Return careseek + "/" + carejong
+        Return licence + "/" + licenceKind
     End Function
 End Module
