@@ -30,11 +30,11 @@ Public Class frmPDSmsg
 
 
     Private Sub btnNims_Click(sender As Object, e As EventArgs) Handles btnNims.Click
-        Dim xfrmPDSChk As frmPDSBrowser
+        Dim PDSBrowser As frmPDSBrowser
 
-        xfrmPDSChk = New frmPDSBrowser
-        xfrmPDSChk.PDSBrowserCall(eJumin, DocJin, PDSSaup)
-        xfrmPDSChk.Show()
+        PDSBrowser = New frmPDSBrowser
+        PDSBrowser.PDSBrowserCall(eJumin, DocJin, PDSSaup)
+        PDSBrowser.Show()
 
         Me.Dispose()
     End Sub

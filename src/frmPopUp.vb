@@ -6,8 +6,8 @@ Public Class frmPopUp
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
         If chkNoUse.Checked = True Then
             pelnodexModCommon.clsBaseList.Replace("PDS", "사용안함")
-            Dim tmp As clsPDS = New clsPDS
-            tmp.PDSNoUseStatus(ID)
+            Dim PDS As clsPDS = New clsPDS
+            PDS.PDSNoUseStatus(ID)
             Dispose()
             Return
         End If
