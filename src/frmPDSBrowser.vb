@@ -31,19 +31,15 @@ Public Class frmPDSBrowser
     End Sub
 
     Private Function APIpopupCall(docKey As String, docLcn As String, fg As String, encJumin As String, Saup As String) As String
-        Dim k = docKey
-        Dim lcn = docLcn
-        Dim efg = fg
-        Dim s = encJumin
         Dim swid = "YOUR_SOFTWARE_ID"
         Dim dataform As String = ""
         Dim APIurl = ""
         Dim request As Object
 
-        dataform = $"k={Net.WebUtility.UrlEncode(k)}"
-        dataform += $"&lcn={Net.WebUtility.UrlEncode(lcn)}"
-        dataform += $"&fg={efg}"
-        dataform += $"&s={Net.WebUtility.UrlEncode(s)}"
+        dataform = $"k={Net.WebUtility.UrlEncode(docKey)}"
+        dataform += $"&lcn={Net.WebUtility.UrlEncode(docLcn)}"
+        dataform += $"&fg={fg}"
+        dataform += $"&s={Net.WebUtility.UrlEncode(encJumin)}"
         dataform += $"&swid={swid}"
 
         APIurl = $"http://{BaseListR.마약류투약내역조회(Val(Saup) - 1).IP주소}:26104/api" & "/apiChkLogin.do"
@@ -52,8 +48,6 @@ Public Class frmPDSBrowser
         request.Open("POST", APIurl, False)
 
         request.Send(dataform)
-
-        Dim line = request.responseText
 
         Return APIurl & "?" & dataform
     End Function
