@@ -398,7 +398,7 @@ Public Class frmPDSToyakHistory
     Public Async Function PDSConfCall() As Task(Of Boolean)
 
         Dim ServiceKey As String
-        Dim Hosts As String = "01"
+        Dim strFg As String = "01"
         Dim DrNo As String
 
         ' Saup is one-based, so "1" selects the first 인증키 entry. PDSSaup is set only after
@@ -413,7 +413,7 @@ Public Class frmPDSToyakHistory
         '02:약물 전체 재조회
         '03:초기조회
 
-        Dim RtnText As String = Await clsPDS.APICall(ServiceKey, DrNo, Hosts, eJumin, "03", "", "", "", PDSSaup)
+        Dim RtnText As String = Await clsPDS.APICall(ServiceKey, DrNo, strFg, eJumin, "03", "", "", "", PDSSaup)
         ' An empty reply (the service unreachable) has nothing to parse.
         If RtnText = "" Then Return False
         Dim resultObject = JObject.Parse(RtnText)
@@ -443,13 +443,13 @@ Public Class frmPDSToyakHistory
     Public Async Function PDSCall(encJumin As String, Gubun As String, Jinchal As String, nt As String, Birth As String, Saup As String) As Task(Of Boolean)
 
         Dim ServiceKey As String
-        Dim Gubuns As String
+        Dim strFg As String
         Dim DrNo As String
 
         Dim RtnText As String
 
         ServiceKey = BaseListR.마약류투약내역조회(Val(Saup) - 1).인증키
-        Gubuns = "01"
+        strFg = "01"
         ' The nt argument is replaced here, so "Y" is always sent whatever the caller passed.
         nt = "Y"
 
@@ -460,7 +460,7 @@ Public Class frmPDSToyakHistory
         eJumin = encJumin
         Me.DocJin = Jinchal
 
-        RtnText = Await clsPDS.APICall(ServiceKey, DrNo, Gubuns, encJumin, Gubun, "", "", nt, Saup)
+        RtnText = Await clsPDS.APICall(ServiceKey, DrNo, strFg, encJumin, Gubun, "", "", nt, Saup)
 
         PDSSaup = Saup
 
